@@ -1,0 +1,72 @@
+Imports Autodesk.AutoCAD.ApplicationServices
+Imports Autodesk.AutoCAD.DatabaseServices
+
+Imports acadApp = Autodesk.AutoCAD.ApplicationServices.Application
+
+Namespace App.ProfileElevation
+Partial Friend Class ElevationSettingsForm
+    ''' <summary>
+    ''' Each picked object is read as a profile view. For each view, a second prompt must return OK
+    ''' before that view's profile names are added. The list is never cleared, so repeated clicks
+    ''' add duplicates.
+    ''' </summary>
+    Private Sub cmd2Profile_Click(sender As Object, e As EventArgs) Handles cmd2Profile.Click
+
+        Dim acDocEd As Autodesk.AutoCAD.EditorInput.Editor = acadApp.DocumentManager.MdiActiveDocument.Editor
+        Try
+
+            Dim acSSPrompt As Autodesk.AutoCAD.EditorInput.PromptSelectionResult
+            Dim acCurDb As Autodesk.AutoCAD.DatabaseServices.Database = acadApp.DocumentManager.MdiActiveDocument.Database
+
+            acSSPrompt = acDocEd.GetSelection()
+            If acSSPrompt.Status = Autodesk.AutoCAD.EditorInput.PromptStatus.OK Then
+
+                Dim acSSobj As Autodesk.AutoCAD.EditorInput.SelectionSet = acSSPrompt.Value
+
+                If acSSobj.Count > 0 Then
+
+                    Using lock As DocumentLock = acDocEd.Document.LockDocument()
+                        Using acTrans = acCurDb.TransactionManager.StartTransaction
+                            For i As Integer = 0 To acSSobj.Count - 1
+                                ' A pick that is not a ProfileView fails this conversion, and the
+                                ' catch below ends the whole loop.
+                                Dim oProfileView As Autodesk.Civil.DatabaseServices.ProfileView = acTrans.GetObject(acSSobj.Item(i).ObjectId, Autodesk.AutoCAD.DatabaseServices.OpenMode.ForRead)
+
+                                Dim acBlkTbl As Autodesk.AutoCAD.DatabaseServices.BlockTable
+                                acBlkTbl = acCurDb.BlockTableId.GetObject(Autodesk.AutoCAD.DatabaseServices.OpenMode.ForRead)
+
+                                Dim acBlkTblRecord As Autodesk.AutoCAD.DatabaseServices.BlockTableRecord
+                                acBlkTblRecord = acTrans.GetObject(acCurDb.CurrentSpaceId, Autodesk.AutoCAD.DatabaseServices.OpenMode.ForWrite)
+
+
+                                ' Only this prompt's status is used; the loop still walks the
+                                ' first selection set.
+                                acSSPrompt = acDocEd.GetSelection()
+                                'Check to ensure we have a selection
+                                If acSSPrompt.Status = Autodesk.AutoCAD.EditorInput.PromptStatus.OK Then
+                                    Dim oProfile As Autodesk.AutoCAD.DatabaseServices.ObjectIdCollection = oProfileView.GetProfileIds
+                                    For iterProfile As Integer = 0 To oProfile.Count - 1
+                                        ' In VB, comparing a String with Nothing also matches "",
+                                        ' so empty names are skipped.
+                                        If oProfile.Item(iterProfile).GetObject(OpenMode.ForRead).Name <> Nothing Then
+                                            cb_ProfileNames.Items.Add(oProfile.Item(iterProfile).GetObject(OpenMode.ForRead).Name)
+                                        End If
+
+                                    Next
+                                End If
+                            Next
+
+                        End Using
+
+                    End Using
+                End If
+            End If
+        Catch ex As System.Exception
+            ' Names added before the failure stay in the list.
+            acDocEd.WriteMessage("cmd2Profile_Click:" & ex.Message)
+            Exit Sub
+        End Try
+
+    End Sub
+End Class
+End Namespace
