@@ -68,5 +68,9 @@ Partial Friend Class ElevationSettingsForm
         End Try
 
     End Sub
+
+    Private Sub cmdExit_Click(sender As Object, e As EventArgs) Handles cmdExit.Click
+        Me.Close()
+    End Sub
 End Class
 End Namespace

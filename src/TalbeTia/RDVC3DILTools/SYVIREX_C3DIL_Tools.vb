@@ -174,7 +174,9 @@ Namespace TalbeTia.RDVC3DILTools
 
         <CommandMethod("SYVIREX_RoadElevations")> _
         Public Sub RoadElevations()
-
+            Using oForm As New App.ProfileElevation.ElevationSettingsForm
+                Autodesk.AutoCAD.ApplicationServices.Application.ShowModalDialog(oForm)
+            End Using
         End Sub
         <CommandMethod("OM_ProfileViewAreas")> _
         Public Sub ProfileViewAreas()
@@ -281,24 +283,31 @@ Namespace TalbeTia
         Public ID As Integer
 
         ''' <summary>
-        ''' Always returns 0, so every pair ranks equal whatever LSOffs and ID hold.
+        ''' Orders by LSOffs, compared ordinally; ID plays no part.
         ''' </summary>
         Public Function CompareTo(ByVal obj As Object) As Integer Implements System.IComparable.CompareTo
-            Return 0
+            Return String.CompareOrdinal(LSOffs, CType(obj, SortByLSOffs).LSOffs)
         End Function
     End Class
     Public Class test
         Public Shared Sub fFillCorridorComboList(ByVal combo As CheckedListBox)
-
+            Dim acCurDb As Database = Autodesk.AutoCAD.ApplicationServices.Application.DocumentManager.MdiActiveDocument.Database
+            Using acTrans = acCurDb.TransactionManager.StartTransaction
+                For Each oCorridorId As ObjectId In CivilApplication.ActiveDocument.CorridorCollection
+                    Dim oCorridor As Corridor = acTrans.GetObject(oCorridorId, OpenMode.ForRead)
+                    combo.Items.Add(oCorridor.Name)
+                Next
+            End Using
         End Sub
     End Class
 
     Public Class Utility
 
         Public Shared Function Polar_Point(ByRef dpo() As Double, ByVal dAngle As Double, ByVal dDist As Double) As Object
-
-
-            Return Nothing
+            Dim dNew() As Double = dpo.Clone()
+            dNew(0) = dpo(0) + dDist * Cos(dAngle)
+            dNew(1) = dpo(1) + dDist * Sin(dAngle)
+            Return dNew
         End Function
 
         ''' <summary>
@@ -306,30 +315,28 @@ Namespace TalbeTia
         ''' copy.
         ''' </summary>
         Public Shared Function Polar_Point(ByRef dpo As Autodesk.AutoCAD.Geometry.Point3d, ByVal dAngle As Double, ByVal dDist As Double) As Autodesk.AutoCAD.Geometry.Point3d
-
-
-            Return Nothing
+            Dim dNew() As Double = Polar_Point(New Double() {dpo.X, dpo.Y, dpo.Z}, dAngle, dDist)
+            Return New Autodesk.AutoCAD.Geometry.Point3d(dNew(0), dNew(1), dNew(2))
         End Function
         Public Shared Function AngleFromXAxis(ByRef dpo1() As Double, ByRef dpo2() As Double) As Double
-
-
-            Return 0.0
+            ' Atan2 gives -PI to PI; AutoCAD measures angles from 0 up to 2 PI.
+            Dim dAngle As Double = Atan2(dpo2(1) - dpo1(1), dpo2(0) - dpo1(0))
+            If dAngle < 0 Then dAngle += 2 * PI
+            Return dAngle
         End Function
         ''' <summary>
         ''' Point3d is a structure, so ByRef hands over the caller's own variables rather than
         ''' copies.
         ''' </summary>
         Public Shared Function AngleFromXAxis(ByRef dpo1 As Autodesk.AutoCAD.Geometry.Point3d, ByRef dpo2 As Autodesk.AutoCAD.Geometry.Point3d) As Double
-
-            Return 0.0
+            Return AngleFromXAxis(New Double() {dpo1.X, dpo1.Y}, New Double() {dpo2.X, dpo2.Y})
         End Function
         ''' <summary>
         ''' Point2d is a structure, so ByRef hands over the caller's own variables rather than
         ''' copies.
         ''' </summary>
         Public Shared Function AngleFromXAxis(ByRef dpo1 As Autodesk.AutoCAD.Geometry.Point2d, ByRef dpo2 As Autodesk.AutoCAD.Geometry.Point2d) As Double
-
-            Return 0.0
+            Return AngleFromXAxis(New Double() {dpo1.X, dpo1.Y}, New Double() {dpo2.X, dpo2.Y})
         End Function
     End Class
 End Namespace

@@ -1,0 +1,6 @@
+Namespace TalbeTia.RDVC3DILTools
+
+    Public Class clPD5Dsec
+
+    End Class
+End Namespace
