@@ -11,7 +11,7 @@ Namespace Autodesk.Civil.DatabaseServices
         Public Function GetProfileIds() As ObjectIdCollection
             Dim ids As New ObjectIdCollection()
             For Each profile As Profile In Database.Objects.OfType(Of Profile)()
-                If profile.Fields.Length > 3 AndAlso String.Equals(profile.Fields(3), Fields(0), StringComparison.OrdinalIgnoreCase) Then ids.Add(profile.ObjectId)
+                If profile.Fields.Length > 3 AndAlso Database.FindByHandle(profile.Fields(3)) Is Me Then ids.Add(profile.ObjectId)
             Next
             Return ids
         End Function
