@@ -58,7 +58,7 @@ Public Class HostTests
     Public Sub TwoProfileListsTheProfilesOfEachPickedViewAndCancelCloses()
         Dim output As String = Nothing
         Dim closedByCancel As Boolean
-        Dim names As String() = RunRoadElevations("1A 1B" & vbLf & "1A" & vbLf & "1B" & vbLf, output, closedByCancel)
+        Dim names As String() = RunRoadElevations("1A 1B" & vbLf, output, closedByCancel)
 
         Assert.Equal({"EG-Main", "FG-Main", "FG-Ramp"}, names)
         Assert.True(closedByCancel)
@@ -66,11 +66,11 @@ Public Class HostTests
     End Sub
 
     <Fact>
-    Public Sub TwoProfileStopsAtAPickedLineAndKeepsTheNamesAddedBefore()
+    Public Sub TwoProfileSkipsAPickedLineAndListsTheViewsAfterIt()
         Dim output As String = Nothing
-        Dim names As String() = RunRoadElevations("1A 3A" & vbLf & "1A" & vbLf, output, Nothing)
+        Dim names As String() = RunRoadElevations("1A 3A 1B" & vbLf, output, Nothing)
 
-        Assert.Equal({"EG-Main", "FG-Main"}, names)
-        Assert.Contains("cmd2Profile_Click:", output)
+        Assert.Equal({"EG-Main", "FG-Main", "FG-Ramp"}, names)
+        Assert.DoesNotContain("cmd2Profile_Click:", output)
     End Sub
 End Class

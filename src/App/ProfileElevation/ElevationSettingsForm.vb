@@ -6,8 +6,8 @@ Imports acadApp = Autodesk.AutoCAD.ApplicationServices.Application
 Namespace App.ProfileElevation
 Partial Friend Class ElevationSettingsForm
     ''' <summary>
-    ''' Each picked object is read as a profile view. For each view, a second prompt must return OK
-    ''' before that view's profile names are added. The list is never cleared, so repeated clicks
+    ''' Each picked profile view adds its profile names; other picked objects are skipped.
+    ''' The list is never cleared, so repeated clicks
     ''' add duplicates.
     ''' </summary>
     Private Sub cmd2Profile_Click(sender As Object, e As EventArgs) Handles cmd2Profile.Click
@@ -28,9 +28,8 @@ Partial Friend Class ElevationSettingsForm
                     Using lock As DocumentLock = acDocEd.Document.LockDocument()
                         Using acTrans = acCurDb.TransactionManager.StartTransaction
                             For i As Integer = 0 To acSSobj.Count - 1
-                                ' A pick that is not a ProfileView fails this conversion, and the
-                                ' catch below ends the whole loop.
-                                Dim oProfileView As Autodesk.Civil.DatabaseServices.ProfileView = acTrans.GetObject(acSSobj.Item(i).ObjectId, Autodesk.AutoCAD.DatabaseServices.OpenMode.ForRead)
+                                Dim oProfileView As Autodesk.Civil.DatabaseServices.ProfileView = TryCast(acTrans.GetObject(acSSobj.Item(i).ObjectId, Autodesk.AutoCAD.DatabaseServices.OpenMode.ForRead), Autodesk.Civil.DatabaseServices.ProfileView)
+                                If oProfileView Is Nothing Then Continue For
 
                                 Dim acBlkTbl As Autodesk.AutoCAD.DatabaseServices.BlockTable
                                 acBlkTbl = acCurDb.BlockTableId.GetObject(Autodesk.AutoCAD.DatabaseServices.OpenMode.ForRead)
@@ -39,9 +38,6 @@ Partial Friend Class ElevationSettingsForm
                                 acBlkTblRecord = acTrans.GetObject(acCurDb.CurrentSpaceId, Autodesk.AutoCAD.DatabaseServices.OpenMode.ForWrite)
 
 
-                                ' Only this prompt's status is used; the loop still walks the
-                                ' first selection set.
-                                acSSPrompt = acDocEd.GetSelection()
                                 'Check to ensure we have a selection
                                 If acSSPrompt.Status = Autodesk.AutoCAD.EditorInput.PromptStatus.OK Then
                                     Dim oProfile As Autodesk.AutoCAD.DatabaseServices.ObjectIdCollection = oProfileView.GetProfileIds
