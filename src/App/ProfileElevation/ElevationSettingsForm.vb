@@ -7,8 +7,7 @@ Namespace App.ProfileElevation
 Partial Friend Class ElevationSettingsForm
     ''' <summary>
     ''' Each picked profile view adds its profile names; other picked objects are skipped.
-    ''' The list is never cleared, so repeated clicks
-    ''' add duplicates.
+    ''' The list is never cleared, so repeated clicks add duplicates.
     ''' </summary>
     Private Sub cmd2Profile_Click(sender As Object, e As EventArgs) Handles cmd2Profile.Click
 
