@@ -27,7 +27,7 @@ Partial Class ElevationSettingsForm
     Public WithEvents lstLayers As System.Windows.Forms.CheckedListBox
     Public WithEvents Label1 As System.Windows.Forms.Label
     Public WithEvents Frame1 As System.Windows.Forms.GroupBox
-    Public WithEvents cdmOK As System.Windows.Forms.Button
+    Public WithEvents cmdOK As System.Windows.Forms.Button
     Public WithEvents cmdExit As System.Windows.Forms.Button
     Public HelpToolTip As System.Windows.Forms.ToolTip
     <System.Diagnostics.DebuggerStepThrough()> _
@@ -40,7 +40,7 @@ Partial Class ElevationSettingsForm
         Me.lstLayers = New System.Windows.Forms.CheckedListBox()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Frame1 = New System.Windows.Forms.GroupBox()
-        Me.cdmOK = New System.Windows.Forms.Button()
+        Me.cmdOK = New System.Windows.Forms.Button()
         Me.cmdExit = New System.Windows.Forms.Button()
         Me.chkProfileElevation = New System.Windows.Forms.CheckBox()
         Me.cmd2Profile = New System.Windows.Forms.Button()
@@ -161,19 +161,19 @@ Partial Class ElevationSettingsForm
         Me.Frame1.TabStop = False
         Me.Frame1.Text = "Select Blocks "
         '
-        'cdmOK
+        'cmdOK
         '
-        Me.cdmOK.BackColor = System.Drawing.SystemColors.Control
-        Me.cdmOK.Cursor = System.Windows.Forms.Cursors.Default
-        Me.cdmOK.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.cdmOK.Location = New System.Drawing.Point(9, 382)
-        Me.cdmOK.Name = "cdmOK"
-        Me.cdmOK.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.cdmOK.Size = New System.Drawing.Size(98, 27)
-        Me.cdmOK.TabIndex = 0
-        Me.cdmOK.Text = "&Start"
-        Me.HelpToolTip.SetToolTip(Me.cdmOK, "Start command")
-        Me.cdmOK.UseVisualStyleBackColor = False
+        Me.cmdOK.BackColor = System.Drawing.SystemColors.Control
+        Me.cmdOK.Cursor = System.Windows.Forms.Cursors.Default
+        Me.cmdOK.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.cmdOK.Location = New System.Drawing.Point(9, 382)
+        Me.cmdOK.Name = "cmdOK"
+        Me.cmdOK.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.cmdOK.Size = New System.Drawing.Size(98, 27)
+        Me.cmdOK.TabIndex = 0
+        Me.cmdOK.Text = "&Start"
+        Me.HelpToolTip.SetToolTip(Me.cmdOK, "Start command")
+        Me.cmdOK.UseVisualStyleBackColor = False
         '
         'cmdExit
         '
@@ -454,7 +454,7 @@ Partial Class ElevationSettingsForm
         Me.Controls.Add(Me.Label11)
         Me.Controls.Add(Me.GroupBox_Block)
         Me.Controls.Add(Me.TabControl1)
-        Me.Controls.Add(Me.cdmOK)
+        Me.Controls.Add(Me.cmdOK)
         Me.Controls.Add(Me.cmdExit)
         Me.Controls.Add(Me.Frame1)
         Me.Cursor = System.Windows.Forms.Cursors.Default
