@@ -39,12 +39,12 @@ Partial Friend Class ElevationSettingsForm
 
                                 'Check to ensure we have a selection
                                 If acSSPrompt.Status = Autodesk.AutoCAD.EditorInput.PromptStatus.OK Then
-                                    Dim oProfile As Autodesk.AutoCAD.DatabaseServices.ObjectIdCollection = oProfileView.GetProfileIds
-                                    For iterProfile As Integer = 0 To oProfile.Count - 1
+                                    Dim oProfileIds As Autodesk.AutoCAD.DatabaseServices.ObjectIdCollection = oProfileView.GetProfileIds
+                                    For iterProfile As Integer = 0 To oProfileIds.Count - 1
                                         ' In VB, comparing a String with Nothing also matches "",
                                         ' so empty names are skipped.
-                                        If oProfile.Item(iterProfile).GetObject(OpenMode.ForRead).Name <> Nothing Then
-                                            cb_ProfileNames.Items.Add(oProfile.Item(iterProfile).GetObject(OpenMode.ForRead).Name)
+                                        If oProfileIds.Item(iterProfile).GetObject(OpenMode.ForRead).Name <> Nothing Then
+                                            cb_ProfileNames.Items.Add(oProfileIds.Item(iterProfile).GetObject(OpenMode.ForRead).Name)
                                         End If
 
                                     Next
